@@ -88,12 +88,12 @@ Public Class Form1
         Dim Pn As New Pen(Color.Red)
         Pn.Width = 1.0
         Dim pts(1) As Point
-        g.DrawEllipse(Pn, pnt(selection, 0).X, pnt(selection, 0).Y, 2, 2)
         Dim x As Integer
         For x = 0 To 40
             pnt(selection, x).X = Bogers(selection).Xposition
             pnt(selection, x).Y = Bogers(selection).Yposition
         Next x
+        g.DrawEllipse(Pn, pnt(selection, 0).X, pnt(selection, 0).Y, 2, 2)
     End Sub
     ' ==================================================
     ' create a boger with different color and point base
