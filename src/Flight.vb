@@ -68,11 +68,9 @@ Public Class Flight
     ''' </summary>
     Public Property Heads()
         Get
-            H = Math.Atan(dY / dX) * 180 / Math.PI
-            If dX > 0 Then
-                H = 90 + H
-            Else
-                H = 270 + H
+            H = Math.Atan2(dX, -dY) * 180 / Math.PI
+            If H < 0 Then
+                H = 360 + H
             End If
             Return H
         End Get

@@ -17,6 +17,8 @@ Public Class FlightTests
     <InlineData(1, 1, 135)>
     <InlineData(-1, 1, 225)>
     <InlineData(-1, -1, 315)>
+    <InlineData(0, -1, 0)>
+    <InlineData(0, 1, 180)>
     Public Sub HeadsIsClockwiseFromUpInEachQuadrant(ByVal dX As Single, ByVal dY As Single, ByVal heading As Double)
         Assert.Equal(heading, CDbl(Bogey(dX, dY).Heads), 3)
     End Sub
@@ -36,6 +38,14 @@ Public Class FlightTests
         Assert.Equal(10.0, CDbl(b.Speed), 3)
         Assert.Equal(CDbl(b.DeltaX), CDbl(b.Xposition), 4)
         Assert.Equal(CDbl(b.DeltaY), CDbl(b.Yposition), 4)
+    End Sub
+
+    <Fact>
+    Public Sub UpdatePositionLeavesABogeyWithNoStepInPlace()
+        Dim b As Flight = Bogey(0, 0)
+        b.UpdatePosition(100, 100)
+        Assert.Equal(0.0F, b.Xposition)
+        Assert.Equal(0.0F, b.Yposition)
     End Sub
 
 End Class
