@@ -94,6 +94,8 @@ Public Class Form1
             pnt(selection, x).Y = Bogers(selection).Yposition
         Next x
         g.DrawEllipse(Pn, pnt(selection, 0).X, pnt(selection, 0).Y, 2, 2)
+        Pn.Dispose()
+        g.Dispose()
     End Sub
     ' ==================================================
     ' create a boger with different color and point base
@@ -148,8 +150,14 @@ Public Class Form1
             pts(1).X = pnt(selection, x).X
             pts(1).Y = pnt(selection, x).Y
             g.DrawPolygon(PnTrail2, pts)
+            PnTrail2.Dispose()
             y = y * 1.1
         Next
+        Pn.Dispose()
+        Pn1.Dispose()
+        Pn2.Dispose()
+        PnTrail.Dispose()
+        g.Dispose()
 
     End Sub
     ' ================================================
@@ -185,6 +193,9 @@ Public Class Form1
         End Select
 
         g.DrawEllipse(Pn1, CenterX, CenterY, 3, 3)
+        Pn1.Dispose()
+        PnBlack.Dispose()
+        g.Dispose()
     End Sub
 
     ' ==============================
