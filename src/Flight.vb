@@ -98,23 +98,22 @@ Public Class Flight
         For i = 1 To 3
 
             ' Every branch works out to X = sin(a)*Speed and Y = -cos(a)*Speed, so headings pushed
-            ' below 0 or above 360 still give the right direction. 0.0174... converts degrees to
-            ' radians.
+            ' below 0 or above 360 still give the right direction.
             If AngleDirection(i) <= 90 Then
-                Xdirection(i) = Math.Sin(AngleDirection(i) * 0.017453292519943295) * Speed
-                Ydirection(i) = Math.Cos(AngleDirection(i) * 0.017453292519943295) * Speed * -1
+                Xdirection(i) = Math.Sin(AngleDirection(i) * (Math.PI / 180)) * Speed
+                Ydirection(i) = Math.Cos(AngleDirection(i) * (Math.PI / 180)) * Speed * -1
             ElseIf AngleDirection(i) <= 180 Then
                 Dim f As Single = AngleDirection(i) - 90
-                Xdirection(i) = Math.Cos(f * 0.017453292519943295) * Speed
-                Ydirection(i) = Math.Sin(f * 0.017453292519943295) * Speed
+                Xdirection(i) = Math.Cos(f * (Math.PI / 180)) * Speed
+                Ydirection(i) = Math.Sin(f * (Math.PI / 180)) * Speed
             ElseIf AngleDirection(i) <= 270 Then
                 Dim f As Single = AngleDirection(i) - 180
-                Xdirection(i) = Math.Sin(f * 0.017453292519943295) * Speed * -1
-                Ydirection(i) = Math.Cos(f * 0.017453292519943295) * Speed
+                Xdirection(i) = Math.Sin(f * (Math.PI / 180)) * Speed * -1
+                Ydirection(i) = Math.Cos(f * (Math.PI / 180)) * Speed
             Else
                 Dim f As Single = AngleDirection(i) - 270
-                Xdirection(i) = Math.Cos(f * 0.017453292519943295) * Speed * -1
-                Ydirection(i) = Math.Sin(f * 0.017453292519943295) * Speed * -1
+                Xdirection(i) = Math.Cos(f * (Math.PI / 180)) * Speed * -1
+                Ydirection(i) = Math.Sin(f * (Math.PI / 180)) * Speed * -1
             End If
 
         Next
