@@ -87,7 +87,6 @@ Public Class Form1
         Dim g As Graphics = panel1.CreateGraphics
         Dim Pn As New Pen(Color.Red)
         Pn.Width = 1.0
-        Dim pts(1) As Point
         Dim x As Integer
         For x = 0 To 40
             pnt(selection, x).X = Bogers(selection).Xposition
@@ -110,8 +109,6 @@ Public Class Form1
         Pn1.Width = 2.9
         Dim Pn2 As New Pen(Color.Khaki)
         Pn2.Width = 2.9
-        Dim PnTrail As New Pen(Color.Red)
-        PnTrail.Width = 2
         Dim pts(1) As Point
         Dim x As Integer
         Dim y As Single
@@ -156,7 +153,6 @@ Public Class Form1
         Pn.Dispose()
         Pn1.Dispose()
         Pn2.Dispose()
-        PnTrail.Dispose()
         g.Dispose()
 
     End Sub
