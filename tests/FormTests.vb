@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Each test drives Form1 the way the program joins it: shown, clicked with PerformClick, the
 ' timer's tick and the slider's scroll raised as Windows Forms raises them.
 Public Class FormTests
